@@ -192,7 +192,7 @@ Public Class tipoaplique
         If Inserir.aplique = "5" Then imageminicio5()
 
         imagem = pastadomus & imagemtipo
-        Me.trocaimagem.Image = System.Drawing.Image.FromFile(imagem.ToLower)
+        Me.trocaimagem.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
 End Class

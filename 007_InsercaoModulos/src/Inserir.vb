@@ -17,6 +17,10 @@ Public Class Inserir
     Private rack4 As String
     Private pastadomus As String
     Private imagem As String
+    ''' <summary>
+    ''' The wall-light code that tipoaplique lists models for; the APLIQUE command sets it.
+    ''' </summary>
+    Public Shared aplique As String
 
     Private Sub Inserir_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CarregaVariaveis()
@@ -113,8 +117,9 @@ Public Class Inserir
         ' Set pastadomus before any checkbox or radio is changed below, because their
         ' CheckedChanged handlers build image paths from it.
         pastadomus = My.Application.Info.DirectoryPath
-        ' DirectoryPath has no trailing separator, so one is added before file names are appended.
-        pastadomus = pastadomus + "\"
+        ' DirectoryPath has no trailing separator, so one is added before file names are appended;
+        ' "/" serves on every system, as in tipoaplique.
+        pastadomus = pastadomus + "/"
         imagem = pastadomus + "rack.jpg"
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
 

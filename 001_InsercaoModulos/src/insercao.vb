@@ -6,7 +6,7 @@ Imports System.Runtime.InteropServices
 ''' <summary>
 ''' Reads and writes script variables through acad.exe entry points.
 ''' </summary>
-Public Class class1
+Public Class insercao
 
     'Funções API do AutoCAD direita para trabalhar com Sytem.Variables
     <DllImport("acad.exe", CharSet:=CharSet.Unicode, _
@@ -30,6 +30,23 @@ Public Class class1
                                       ByVal result As IntPtr) As Integer
     End Function
 
+
+    ''' <summary>
+    ''' Command RACK: opens the rack dialog, which reads and writes the drawing's variables.
+    ''' </summary>
+    <CommandMethod("RACK")> Public Shared Sub Rack()
+        Dim dialogo As New Inserir
+        dialogo.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Command APLIQUE: takes the wall-light code from the variable "aplique" and opens its dialog.
+    ''' </summary>
+    <CommandMethod("APLIQUE")> Public Shared Sub Aplique()
+        Inserir.aplique = LerVar("aplique")
+        Dim dialogo As New tipoaplique
+        dialogo.ShowDialog()
+    End Sub
 
     'Define os argumentos
     Const RTSTR As Integer = 5005
