@@ -7,10 +7,6 @@ Partial Public Class EditaMaterial
 
     'Required by the Windows Form Designer
 
-    Public numLinhas As Integer = 0
-    Public Rota As String = "C:\Program Files (x86)\DomusCAD12\"
-    Public band As Boolean = True
-
     Public Sub New()
         InitializeComponent()
     End Sub

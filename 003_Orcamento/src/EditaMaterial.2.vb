@@ -13,7 +13,11 @@ Imports System.Data.Common
 Partial Public Class EditaMaterial
     Inherits System.Windows.Forms.Form
 
-    Public Shared ConnString As String = "Data Source=(local); Initial Catalog=C:\ORCAMENTO\Orcamento.mdf;Integrated Security=True"
+    ''' <summary>
+    ''' The same connection-string setting the table adapters use, so a config can point both at the
+    ''' database server.
+    ''' </summary>
+    Public Shared ConnString As String = My.Settings.C__Orcamento_Orcamento_mdfConnectionString
     ''' <summary>
     ''' One connection shared by every form instance and command call; AbreConexao opens it, and
     ''' testaTabela needs it already open.
@@ -74,5 +78,47 @@ Partial Public Class EditaMaterial
         End Try
 
     End Sub
+
+    ''' <summary>
+    ''' Reads the piece being edited from the drawing's variables (text in NomeTabela, NomePeca1,
+    ''' Tipo and CodigoPeca, the number Espessura), fills the grids with the sheets of that
+    ''' thickness, the coverings, the edge tapes wider than it and the services, and shows the form.
+    ''' </summary>
+    Public Sub Prepara_EditaMaterial()
+        NomeTabela = LeVariavel("NomeTabela")
+        NomePeca1 = LeVariavel("NomePeca1")
+        Tipo = LeVariavel("Tipo")
+        CodigoPeca = LeVariavel("CodigoPeca")
+        Espessura = LeVariavel("Espessura")
+        txtTabela.Text = NomeTabela
+        txtPeca.Text = NomePeca1
+        txtTipo.Text = Tipo
+        txtEspessura.Text = Espessura
+
+        AbreConexao()
+        If Not testaTabela(NomeTabela) Then Exit Sub
+        conexão.Close()
+
+        ChapasTableAdapter.FillByEspessura(_C__Orcamento_Orcamento_mdfDataSet.Chapas, Espessura)
+        RevestimentoTableAdapter.Fill(_C__Orcamento_Orcamento_mdfDataSet1.Revestimento)
+        FitasTableAdapter.FillByLargura(_C__Orcamento_Orcamento_mdfDataSet2.Fitas, Espessura)
+        OutrosTableAdapter.Fill(_C__Orcamento_Orcamento_mdfDataSet5.Outros)
+        ' "São todas Iguais?" rebinds the next edges' grids to this source: the left edge's tapes,
+        ' with its current row, so they show the same tape.
+        FitasBindingSource = BindingSource3
+        Me.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' The first value of a drawing variable: text for an RTSTR, else the number; Nothing when the
+    ''' variable is not set.
+    ''' </summary>
+    Private Function LeVariavel(ByVal nome As String) As Object
+        Dim resultado As IntPtr = IntPtr.Zero
+        If acedGetSym(nome, resultado) <> 5100 OrElse resultado = IntPtr.Zero Then Return Nothing
+        Dim valores() As TypedValue = CType(DisposableWrapper.Create(GetType(ResultBuffer), resultado, True), ResultBuffer).AsArray
+        If valores(0).TypeCode = RTSTR Then Return CStr(valores(0).Value)
+        Return valores(0).Value
+    End Function
 
 End Class

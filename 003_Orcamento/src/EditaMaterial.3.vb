@@ -298,7 +298,7 @@ Partial Public Class EditaMaterial
                 passe2.Parameters.AddWithValue("@Codigo", " " & UniOutro)
                 passe2.Parameters.AddWithValue("@TipoMovel", txtTipo.Text)
                 passe2.Parameters.AddWithValue("@Descricao", If(Descri, ""))
-                passe2.Parameters.AddWithValue("@Peca", If(Peca, ""))
+                passe2.Parameters.AddWithValue("@Peca", If(CodigoPeca, ""))
                 passe2.Parameters.AddWithValue("@NomePeca", If(CodPeca, ""))
                 passe2.Parameters.AddWithValue("@Valor", CStr(Fita))
                 passe2.Parameters.AddWithValue("@Quantidade", CStr(QuantFita))
@@ -359,7 +359,7 @@ Partial Public Class EditaMaterial
 
     End Sub
 
-    Private Sub btnSair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSair.Click
         Me.Close()
     End Sub
 End Class

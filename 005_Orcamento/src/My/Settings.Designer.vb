@@ -43,6 +43,16 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=(local); Initial Catalog=C:\ORCAMENTO\Orcamento.mdf;Integrated Security=True")>  _
+        Public ReadOnly Property C__Orcamento_Orcamento_mdfConnectionString() As String
+            Get
+                Return CType(Me("C__Orcamento_Orcamento_mdfConnectionString"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
