@@ -21,8 +21,10 @@ Public Class Form1
     End Structure
 
     ' Declaracao e estrutura LicenseParameters obrigatorios
+    ' param2 and param3 are passed as plain strings so that Nothing reaches the driver as a null
+    ' pointer (Mono's marshaller fails on Nothing in VB's default by-reference string form).
     Public Declare Function NeoKeyCall Lib "ClientAPI32.dll" _
-    (ByVal cmd As Integer, ByVal param1 As String, ByVal size1 As Int32, ByVal param2 As String, ByVal size2 As Int32, ByVal param3 As String, ByVal size3 As Integer, ByRef param As LicenseParameters) As Short
+    (ByVal cmd As Integer, ByVal param1 As String, ByVal size1 As Int32, <MarshalAs(UnmanagedType.LPStr)> ByVal param2 As String, ByVal size2 As Int32, <MarshalAs(UnmanagedType.LPStr)> ByVal param3 As String, ByVal size3 As Integer, ByRef param As LicenseParameters) As Short
 
 
     Private Sub CreateCDC_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles CreateCDC.LinkClicked
