@@ -16,13 +16,18 @@ Public Module Ui
         Dim erro As Exception = Nothing
         Dim ocioso As EventHandler =
             Sub(s, e)
-                For Each janela As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    If janela.GetType().Name = "MessageBoxForm" Then
-                        If vistos.Add(janela) Then
-                            Mensagens.Add(CStr(janela.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(janela)))
-                            janela.Close()
-                        End If
-                    ElseIf janela.Visible AndAlso vistos.Add(janela) Then
+                Dim abertas As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
+                Dim caixa As Form = abertas.FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                If caixa IsNot Nothing Then
+                    ' A message box first: the window behind it may still be loading.
+                    If vistos.Add(caixa) Then
+                        Mensagens.Add(CStr(caixa.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(caixa)))
+                        caixa.Close()
+                    End If
+                    Return
+                End If
+                For Each janela As Form In abertas
+                    If janela.Visible AndAlso vistos.Add(janela) Then
                         Try
                             acao(janela)
                         Catch ex As Exception
