@@ -95,10 +95,20 @@ Partial Public Class EditaMaterial
         txtTipo.Text = Tipo
         txtEspessura.Text = Espessura
 
+        ' A save that stopped early leaves the shared connection open, and Open throws then.
+        If conexão.State <> ConnectionState.Closed Then conexão.Close()
         AbreConexao()
         If Not testaTabela(NomeTabela) Then Exit Sub
         conexão.Close()
 
+        ' Mono drops the table of a BindingSource chained to another when the designer names it
+        ' before the parent has its DataSet: name the tables again.
+        BindingSource1.DataMember = "Chapas"
+        BindingSource2.DataMember = "Revestimento"
+        BindingSource8.DataMember = "Revestimento"
+        BindingSource4.DataMember = "Fitas"
+        BindingSource5.DataMember = "Fitas"
+        BindingSource6.DataMember = "Fitas"
         ChapasTableAdapter.FillByEspessura(_C__Orcamento_Orcamento_mdfDataSet.Chapas, Espessura)
         RevestimentoTableAdapter.Fill(_C__Orcamento_Orcamento_mdfDataSet1.Revestimento)
         FitasTableAdapter.FillByLargura(_C__Orcamento_Orcamento_mdfDataSet2.Fitas, Espessura)
