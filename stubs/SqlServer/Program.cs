@@ -65,18 +65,18 @@ static class Program
                     var reply = new TdsWriter();
                     try
                     {
-                    switch (type)
-                    {
-                        case 0x12: reply.PreLogin(); break;
-                        case 0x10: reply.LoginAck(); break;
-                        case 0x01: Execute(db, reply, Tds.Batch(message), null, false); break;
-                        case 0x03:
-                            var rpc = Tds.Rpc(message);
-                            Execute(db, reply, rpc.Item1, rpc.Item2, true);
-                            break;
-                        case 0x06: reply.Done(0xFD, 0x0020, 0, 0); break;   // attention
-                        default: reply.Done(0xFD, 0, 0, 0); break;
-                    }
+                        switch (type)
+                        {
+                            case 0x12: reply.PreLogin(); break;
+                            case 0x10: reply.LoginAck(); break;
+                            case 0x01: Execute(db, reply, Tds.Batch(message), null, false); break;
+                            case 0x03:
+                                var rpc = Tds.Rpc(message);
+                                Execute(db, reply, rpc.Item1, rpc.Item2, true);
+                                break;
+                            case 0x06: reply.Done(0xFD, 0x0020, 0, 0); break;   // attention
+                            default: reply.Done(0xFD, 0, 0, 0); break;
+                        }
                     }
                     catch (NotSupportedException e)
                     {
