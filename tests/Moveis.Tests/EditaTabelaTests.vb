@@ -129,7 +129,7 @@ Public Class EditaTabelaTests
     End Sub
 
     <Fact>
-    Public Sub MissingMaterialUnmatchedPieceAndSairChangeNothing()
+    Public Sub MissingMaterialUnmatchedPieceAndSairChangeNothingAndThicknessZeroListsEverySheet()
         Numero("Espessura", 99)
         Ui.Executa(AddressOf EditaMaterial.Editat, AddressOf Altera)
         Assert.Equal({"Não existe material ou fita cadastrada com a espesura da peça , volte e Cadastre material ou fita"}, Mensagens)
@@ -140,8 +140,15 @@ Public Class EditaTabelaTests
         Assert.Equal({"Nada foi atualizado na peça"}, Mensagens)
 
         Texto("CodigoPeca", "P01")
-        Ui.Executa(AddressOf EditaMaterial.Editat, Sub(janela) Controle(Of Button)(janela, "btnSair").PerformClick())
+        Numero("Espessura", 0)
+        Dim chapas As String = Nothing
+        Ui.Executa(AddressOf EditaMaterial.Editat,
+                   Sub(janela)
+                       chapas = Codigos(janela, 2)
+                       Controle(Of Button)(janela, "btnSair").PerformClick()
+                   End Sub)
         Assert.Empty(Mensagens)
+        Assert.Equal("CH18A,CH18B,CH15", chapas)
         Assert.Equal("|||||||", Peca("P01"))
     End Sub
 End Class

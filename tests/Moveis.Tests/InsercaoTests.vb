@@ -56,17 +56,20 @@ Public Class RackTests
     End Sub
 
     <Fact>
-    Public Sub CancelarWritesXxAndAMissingVariableLeavesItsFieldEmpty()
+    Public Sub CancelarWritesXxAndAMissingOrNonNumericVariableLeavesItsFieldEmpty()
         Prepara(1)
         Apaga("xprof")
-        Dim profundidade As String = Nothing
+        Texto("xalt", "alto")
+        Dim vazios As String() = Nothing
         Ui.Executa(AddressOf insercao.Rack,
                    Sub(janela)
-                       profundidade = Controle(Of TextBox)(janela, "Textprofundidade").Text
+                       vazios = {Controle(Of TextBox)(janela, "Textprofundidade").Text, Controle(Of TextBox)(janela, "Textaltura").Text}
                        Controle(Of Button)(janela, "Button2").PerformClick()
                    End Sub)
-        Assert.Equal({"Retornei nada   resbuf"}, Mensagens)
-        Assert.Equal("", profundidade)
+        Assert.Equal(2, Mensagens.Count)
+        Assert.Equal("Retornei nada   resbuf", Mensagens(0))
+        Assert.StartsWith("Erro = System.FormatException", Mensagens(1))
+        Assert.Equal({"", ""}, vazios)
         Assert.Equal("xx", Valor("xlar"))
         Assert.Null(Valor("xprof"))
     End Sub
