@@ -3,7 +3,6 @@
 using System;
 using System.Collections;
 using System.Collections.Generic;
-using System.Linq;
 using System.Runtime.InteropServices;
 using Autodesk.AutoCAD.Geometry;
 using Autodesk.AutoCAD.Runtime;
@@ -143,7 +142,6 @@ namespace Autodesk.AutoCAD.DatabaseServices
     public class AttributeCollection : IEnumerable<ObjectId>
     {
         internal readonly List<ObjectId> ids = new List<ObjectId>();
-        public int Count { get { return ids.Count; } }
         public ObjectId AppendAttribute(AttributeReference attribute)
         {
             ObjectId id = attribute.ObjectId.IsNull ? ownerDatabase.Add(attribute) : attribute.ObjectId;
