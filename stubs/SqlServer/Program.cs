@@ -6,8 +6,6 @@
 //   a new database file is created from the schema script (default: Orcamento.sql beside it).
 using System;
 using System.Collections.Generic;
-using System.Data;
-using System.Globalization;
 using System.IO;
 using System.Linq;
 using System.Net;
