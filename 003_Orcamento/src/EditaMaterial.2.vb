@@ -38,14 +38,14 @@ Partial Public Class EditaMaterial
         Dim dbReader As DbDataReader = Nothing
         Dim dbCommand As DbCommand = conexão.CreateCommand
 
-        Dim sqlTestaTabela As String = "SELECT * FROM Pecas"
+        Dim sqlTestaTabela As String = "SELECT * FROM Pecas WHERE RTRIM(LTRIM(NomeTabela)) = @NomeTabela"
         dbCommand.CommandText = sqlTestaTabela
+        dbCommand.Parameters.Add(New SqlParameter("@NomeTabela", nome))
         Try
             dbReader = dbCommand.ExecuteReader
-            ' The result of Read is ignored, so an empty Pecas table still counts as existing;
-            ' only an exception gives False.
-            dbReader.Read()
-            testaTabela = True
+            ' The table exists when Pecas holds a piece of it.
+            testaTabela = dbReader.Read()
+            If Not testaTabela Then MsgBox("Tabela não existe")
 
         Catch ex As System.Exception
             ' Both the exception text and the fixed message are shown, so one failure produces two
@@ -98,7 +98,8 @@ Partial Public Class EditaMaterial
         ' A save that stopped early leaves the shared connection open, and Open throws then.
         If conexão.State <> ConnectionState.Closed Then conexão.Close()
         AbreConexao()
-        If Not testaTabela(NomeTabela) Then Exit Sub
+        ' Pecas holds the table's name without its last two characters, as btnAltera looks it up.
+        If Not testaTabela(Mid(NomeTabela, 1, Len(NomeTabela) - 2)) Then Exit Sub
         conexão.Close()
 
         ' Mono drops the table of a BindingSource chained to another when the designer names it

@@ -70,8 +70,9 @@ Partial Public Class EditaMaterial
         txtTabela.Text = NomeTabela
         txtPeca.Text = NomePeca1
         txtTipo.Text = Tipo.ToString
-        ' A grid with one row or fewer counts as empty. Or evaluates both counts before testing.
-        If DataGridView2.Rows.Count - 1 <= 0 Or DataGridView1.RowCount - 1 <= 0 Then
+        ' A grid with one row or fewer counts as empty; the external covering's only when its box is
+        ' checked. Or evaluates both sides before testing.
+        If DataGridView2.Rows.Count - 1 <= 0 Or (chkExterno.Checked And DataGridView1.RowCount - 1 <= 0) Then
             MsgBox("Não existe material ou fita cadastrada com a espesura da peça , volte e Cadastre material ou fita")
             Me.Close()
             Exit Sub
@@ -155,17 +156,6 @@ Partial Public Class EditaMaterial
             chkAbaixo.Checked = False
         End If
         If chkOutros.Checked Then
-            ' The empty loop only leaves Row on the last entry of SelectedRows, so one extra item
-            ' is saved per click. With no row selected, Row stays Nothing and the cell reads below
-            ' throw.
-            For Each Row In Me.DataGridView8.SelectedRows
-            Next
-            UniOutro = Row.Cells(0).Value
-            Descri = Row.Cells(1).Value
-            Fita = Row.Cells(2).Value
-            QuantFita = Row.Cells(3).Value
-            ' A unit value of 12.5 with quantity 4 gives 50.
-            TotalFita = Fita * QuantFita
             ' Keeps at most 20 characters, so a 25-character code is cut to its first 20.
             CodPeca = Mid(CodigoPeca, 1, 20)
         End If
@@ -202,14 +192,17 @@ Partial Public Class EditaMaterial
             If chkOutros.Checked Then
                 Outros = 1
                 Dim sql4 As String
-                ' This delete removes every extras row of the assembly, whatever the table or
-                ' furniture type. The per-piece delete in the other branch also filters on
-                ' NomeTabela and TipoMovel.
+                ' Removes the assembly's extras rows for this table and furniture type, as the
+                ' per-piece delete in the other branch does.
                 sql4 = "DELETE FROM dbo.OutrosEscolhidosTabelas WHERE " & _
-" Rtrim(ltrim(dbo.OutrosEscolhidosTabelas.Peca)) = " & "@Conjunto"
+" Rtrim(ltrim(dbo.OutrosEscolhidosTabelas.Peca)) = " & "@Conjunto" & " and " & _
+" RTRIM(LTRIM( dbo.OutrosEscolhidosTabelas.NomeTabela)) = " & "@NomeTabela" & " And " & _
+" Ltrim(Rtrim( dbo.OutrosEscolhidosTabelas.TipoMovel)) = " & "@TipoMovel"
 
                 Dim passe4 As New SqlCommand(sql4, conexão)
                 passe4.Parameters.AddWithValue("@Conjunto", LTrim(RTrim(Conjunto)))
+                passe4.Parameters.AddWithValue("@NomeTabela", RTrim(LTrim(txtTabela.Text)))
+                passe4.Parameters.AddWithValue("@TipoMovel", RTrim(LTrim(txtTipo.Text)))
                 Dim linhas4 As Integer = passe4.ExecuteNonQuery()
                 ' A zero count is only reported and the insert still runs, so the first save of an
                 ' assembly with extras shows this message.
@@ -219,26 +212,35 @@ Partial Public Class EditaMaterial
                 ComandoFita = conexão.CreateCommand
                 Dim Command3 As String = "Insert Into dbo.OutrosEscolhidosTabelas  (NomeTabela,Codigo,TipoMovel,Descricao,Peca,NomePeca,Valor,Quantidade, ValorTotal ) " & _
                 " " & " VALUES (@NomeTabela, @Codigo, @TipoMovel, @Descricao, @Peca, @NomePeca, @Valor, @Quantidade, @ValorTotal)"
-                Dim passe2 As New SqlCommand(Command3, conexão)
-                passe2.Parameters.AddWithValue("@NomeTabela", txtTabela.Text)
-                ' Codigo is stored with a leading space, and Material with a space on each side.
-                ' Every comparison in this method trims both sides, so keep trimming on any lookup
-                ' of these columns.
-                passe2.Parameters.AddWithValue("@Codigo", " " & UniOutro)
-                passe2.Parameters.AddWithValue("@TipoMovel", txtTipo.Text)
-                passe2.Parameters.AddWithValue("@Descricao", If(Descri, ""))
-                passe2.Parameters.AddWithValue("@Peca", If(Conjunto, ""))
-                passe2.Parameters.AddWithValue("@NomePeca", If(CodPeca, ""))
-                ' CStr formats with the current culture, so 12.5 is stored as "12,5" under a
-                ' comma-decimal culture. Readers of these text columns must parse with the same
-                ' culture.
-                passe2.Parameters.AddWithValue("@Valor", CStr(Fita))
-                passe2.Parameters.AddWithValue("@Quantidade", CStr(QuantFita))
-                passe2.Parameters.AddWithValue("@ValorTotal", TotalFita & " ")
-                Dim linhas2 As Integer = passe2.ExecuteNonQuery()
-                If linhas2 <= 0 Then
-                    MsgBox("Nada foi Inserido nos  outros de conjunto")
-                End If
+                ' One row for each extra item selected in DataGridView8, none when none is selected.
+                For Each Row In Me.DataGridView8.SelectedRows
+                    UniOutro = Row.Cells(0).Value
+                    Descri = Row.Cells(1).Value
+                    Fita = Row.Cells(2).Value
+                    QuantFita = Row.Cells(3).Value
+                    ' A unit value of 12.5 with quantity 4 gives 50.
+                    TotalFita = Fita * QuantFita
+                    Dim passe2 As New SqlCommand(Command3, conexão)
+                    passe2.Parameters.AddWithValue("@NomeTabela", txtTabela.Text)
+                    ' Codigo is stored with a leading space, and Material with a space on each side.
+                    ' Every comparison in this method trims both sides, so keep trimming on any lookup
+                    ' of these columns.
+                    passe2.Parameters.AddWithValue("@Codigo", " " & UniOutro)
+                    passe2.Parameters.AddWithValue("@TipoMovel", txtTipo.Text)
+                    passe2.Parameters.AddWithValue("@Descricao", If(Descri, ""))
+                    passe2.Parameters.AddWithValue("@Peca", If(Conjunto, ""))
+                    passe2.Parameters.AddWithValue("@NomePeca", If(CodPeca, ""))
+                    ' CStr formats with the current culture, so 12.5 is stored as "12,5" under a
+                    ' comma-decimal culture. Readers of these text columns must parse with the same
+                    ' culture.
+                    passe2.Parameters.AddWithValue("@Valor", CStr(Fita))
+                    passe2.Parameters.AddWithValue("@Quantidade", CStr(QuantFita))
+                    passe2.Parameters.AddWithValue("@ValorTotal", TotalFita & " ")
+                    Dim linhas2 As Integer = passe2.ExecuteNonQuery()
+                    If linhas2 <= 0 Then
+                        MsgBox("Nada foi Inserido nos  outros de conjunto")
+                    End If
+                Next
 
             End If
             Dim sql3 As String
@@ -263,7 +265,7 @@ Partial Public Class EditaMaterial
             passe3.Parameters.AddWithValue("@FitaDir", If(FitaDir, ""))
             passe3.Parameters.AddWithValue("@FitaAcima", If(FitaAci, ""))
             passe3.Parameters.AddWithValue("@FitaAbaixo", If(FitaAba, ""))
-            ' "1" marks that an extra item was saved with this click. Otherwise "0" is written,
+            ' "1" marks that extras were chosen with this click. Otherwise "0" is written,
             ' even though extras rows from earlier clicks are left in place.
             passe3.Parameters.AddWithValue("@Outros", CStr(Outros))
             passe3.Parameters.AddWithValue("@Conjunto", LTrim(RTrim(Conjunto)))
@@ -293,20 +295,28 @@ Partial Public Class EditaMaterial
                 End If
                 Dim Command3 As String = "Insert Into dbo.OutrosEscolhidosTabelas  (NomeTabela,Codigo,TipoMovel,Descricao,Peca,NomePeca,Valor,Quantidade, ValorTotal ) " & _
     " " & " VALUES (@NomeTabela, @Codigo, @TipoMovel, @Descricao, @Peca, @NomePeca, @Valor, @Quantidade, @ValorTotal)"
-                Dim passe2 As New SqlCommand(Command3, conexão)
-                passe2.Parameters.AddWithValue("@NomeTabela", txtTabela.Text)
-                passe2.Parameters.AddWithValue("@Codigo", " " & UniOutro)
-                passe2.Parameters.AddWithValue("@TipoMovel", txtTipo.Text)
-                passe2.Parameters.AddWithValue("@Descricao", If(Descri, ""))
-                passe2.Parameters.AddWithValue("@Peca", If(CodigoPeca, ""))
-                passe2.Parameters.AddWithValue("@NomePeca", If(CodPeca, ""))
-                passe2.Parameters.AddWithValue("@Valor", CStr(Fita))
-                passe2.Parameters.AddWithValue("@Quantidade", CStr(QuantFita))
-                passe2.Parameters.AddWithValue("@ValorTotal", TotalFita & " ")
-                Dim linhas2 As Integer = passe2.ExecuteNonQuery()
-                If linhas2 <= 0 Then
-                    MsgBox("Nada foi Inserido  em outros")
-                End If
+                ' One row for each extra item selected in DataGridView8, none when none is selected.
+                For Each Row In Me.DataGridView8.SelectedRows
+                    UniOutro = Row.Cells(0).Value
+                    Descri = Row.Cells(1).Value
+                    Fita = Row.Cells(2).Value
+                    QuantFita = Row.Cells(3).Value
+                    TotalFita = Fita * QuantFita
+                    Dim passe2 As New SqlCommand(Command3, conexão)
+                    passe2.Parameters.AddWithValue("@NomeTabela", txtTabela.Text)
+                    passe2.Parameters.AddWithValue("@Codigo", " " & UniOutro)
+                    passe2.Parameters.AddWithValue("@TipoMovel", txtTipo.Text)
+                    passe2.Parameters.AddWithValue("@Descricao", If(Descri, ""))
+                    passe2.Parameters.AddWithValue("@Peca", If(CodigoPeca, ""))
+                    passe2.Parameters.AddWithValue("@NomePeca", If(CodPeca, ""))
+                    passe2.Parameters.AddWithValue("@Valor", CStr(Fita))
+                    passe2.Parameters.AddWithValue("@Quantidade", CStr(QuantFita))
+                    passe2.Parameters.AddWithValue("@ValorTotal", TotalFita & " ")
+                    Dim linhas2 As Integer = passe2.ExecuteNonQuery()
+                    If linhas2 <= 0 Then
+                        MsgBox("Nada foi Inserido  em outros")
+                    End If
+                Next
             End If
 
 

@@ -59,7 +59,7 @@ Public Class EditaTabelaTests
     End Function
 
     Private Function Servicos() As List(Of String)
-        Return banco.Linhas("SELECT NomeTabela, Codigo, TipoMovel, Descricao, Peca, NomePeca, Valor, Quantidade, ValorTotal FROM OutrosEscolhidosTabelas")
+        Return banco.Linhas("SELECT NomeTabela, Codigo, TipoMovel, Descricao, Peca, NomePeca, Valor, Quantidade, ValorTotal FROM OutrosEscolhidosTabelas ORDER BY NomeTabela, Codigo")
     End Function
 
     <Fact>
@@ -85,7 +85,7 @@ Public Class EditaTabelaTests
     End Sub
 
     <Fact>
-    Public Sub SecondSaveReplacesThePieceServices()
+    Public Sub EachSaveReplacesThePieceServicesWithTheSelectedOnes()
         For Each escolha In {Tuple.Create(0, 4), Tuple.Create(1, 2)}
             Ui.Executa(AddressOf EditaMaterial.Editat,
                        Sub(janela)
@@ -96,13 +96,33 @@ Public Class EditaTabelaTests
         Assert.Empty(Mensagens)
         Assert.Equal({"Cozinha|S2|Balcao|Frete|P01|P01|40|2|80"}, Servicos())
         Assert.Equal("CH18A|||||||1", Peca("P01"))
+
+        Ui.Executa(AddressOf EditaMaterial.Editat,
+                   Sub(janela)
+                       Servico(janela, 0, 1)
+                       Grade(janela, 8).Rows(1).Selected = True
+                       Grade(janela, 8).Rows(1).Cells(3).Value = 3
+                       Altera(janela)
+                   End Sub)
+        Assert.Equal({"Cozinha|S1|Balcao|Montagem|P01|P01|12.5|1|12.5", "Cozinha|S2|Balcao|Frete|P01|P01|40|3|120"}, Servicos())
+
+        Ui.Executa(AddressOf EditaMaterial.Editat,
+                   Sub(janela)
+                       Marca(janela, "chkOutros")
+                       Grade(janela, 8).ClearSelection()
+                       Escolhe(janela, 2, 1)
+                       Altera(janela)
+                   End Sub)
+        Assert.Empty(Mensagens)
+        Assert.Empty(Servicos())
+        Assert.Equal("CH18B|||||||1", Peca("P01"))
     End Sub
 
     <Fact>
     Public Sub VisibleAssemblyGetsTheChoicesOnEveryPieceAndItsServicesReplaced()
         Texto("CodigoPeca", "P02")
         Texto("NomePeca1", "Porta direita")
-        banco.Executa("INSERT INTO OutrosEscolhidosTabelas (NomeTabela, Codigo, Peca) VALUES ('Cozinha','S1','C2')")
+        banco.Executa("INSERT INTO OutrosEscolhidosTabelas (NomeTabela, Codigo, TipoMovel, Peca) VALUES ('Cozinha','S1','Balcao','C2'), ('Sala','S1','Balcao','C2')")
         Ui.Executa(AddressOf EditaMaterial.Editat,
                    Sub(janela)
                        Marca(janela, "chkInterno")
@@ -114,7 +134,7 @@ Public Class EditaTabelaTests
         Assert.Equal("CH18A||RV2|||||1", Peca("P02"))
         Assert.Equal("CH18A||RV2|||||1", Peca("P03"))
         Assert.Equal("|||||||", Peca("P01"))
-        Assert.Equal({"Cozinha|S2|Balcao|Frete|C2|P02|40|1|40"}, Servicos())
+        Assert.Equal({"Cozinha|S2|Balcao|Frete|C2|P02|40|1|40", "Sala|S1|Balcao||C2||||"}, Servicos())
     End Sub
 
     <Fact>
@@ -129,7 +149,12 @@ Public Class EditaTabelaTests
     End Sub
 
     <Fact>
-    Public Sub MissingMaterialUnmatchedPieceAndSairChangeNothingAndThicknessZeroListsEverySheet()
+    Public Sub MissingTableMaterialOrPieceAndSairChangeNothingThicknessZeroListsEverySheetAndOnlyACheckedCoveringMustExist()
+        Texto("NomeTabela", "Sala01")
+        Ui.Executa(AddressOf EditaMaterial.Editat, AddressOf Altera)
+        Assert.Equal({"Tabela não existe"}, Mensagens)
+
+        Texto("NomeTabela", "Cozinha01")
         Numero("Espessura", 99)
         Ui.Executa(AddressOf EditaMaterial.Editat, AddressOf Altera)
         Assert.Equal({"Não existe material ou fita cadastrada com a espesura da peça , volte e Cadastre material ou fita"}, Mensagens)
@@ -150,5 +175,11 @@ Public Class EditaTabelaTests
         Assert.Empty(Mensagens)
         Assert.Equal("CH18A,CH18B,CH15", chapas)
         Assert.Equal("|||||||", Peca("P01"))
+
+        Numero("Espessura", 18)
+        banco.Executa("DELETE FROM Revestimento")
+        Ui.Executa(AddressOf EditaMaterial.Editat, AddressOf Altera)
+        Assert.Empty(Mensagens)
+        Assert.Equal("CH18A|||||||0", Peca("P01"))
     End Sub
 End Class
