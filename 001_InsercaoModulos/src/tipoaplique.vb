@@ -102,6 +102,7 @@ Public Class tipoaplique
         imagem = pastadomus & imagemtipo
         ' Image.FromFile throws if the file is missing and keeps the file open while the image is
         ' in use.
+        If trocaimagem.Image IsNot Nothing Then trocaimagem.Image.Dispose()
         trocaimagem.Image = System.Drawing.Image.FromFile(imagem)
 
     End Sub
@@ -123,6 +124,7 @@ Public Class tipoaplique
 
         ListBox1.SelectedIndex = CInt(localizacao)
         imagem = pastadomus & imagemtipo
+        If trocaimagem.Image IsNot Nothing Then trocaimagem.Image.Dispose()
         trocaimagem.Image = System.Drawing.Image.FromFile(imagem)
 
     End Sub
@@ -146,6 +148,7 @@ Public Class tipoaplique
 
         ListBox1.SelectedIndex = CInt(localizacao)
         imagem = pastadomus & imagemtipo
+        If trocaimagem.Image IsNot Nothing Then trocaimagem.Image.Dispose()
         trocaimagem.Image = System.Drawing.Image.FromFile(imagem)
 
     End Sub
@@ -169,6 +172,7 @@ Public Class tipoaplique
 
         ListBox1.SelectedIndex = CInt(localizacao)
         imagem = pastadomus & imagemtipo
+        If trocaimagem.Image IsNot Nothing Then trocaimagem.Image.Dispose()
         trocaimagem.Image = System.Drawing.Image.FromFile(imagem)
 
     End Sub
@@ -192,6 +196,7 @@ Public Class tipoaplique
         If Inserir.aplique = "5" Then imageminicio5()
 
         imagem = pastadomus & imagemtipo
+        If Me.trocaimagem.Image IsNot Nothing Then Me.trocaimagem.Image.Dispose()
         Me.trocaimagem.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 

@@ -38,6 +38,7 @@ Public Class Inserir
     ''' </summary>
     Private Sub Button2_setfocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.GotFocus
         imagem = pastadomus + "rack.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
@@ -47,6 +48,7 @@ Public Class Inserir
 
     Private Sub Button1_setfocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.GotFocus
         imagem = pastadomus + "rack.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
 
     End Sub
@@ -121,6 +123,7 @@ Public Class Inserir
         ' "/" serves on every system, as in tipoaplique.
         pastadomus = pastadomus + "/"
         imagem = pastadomus + "rack.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
 
         TextLargura.Text = insercao.LerVar("xlar")
@@ -164,6 +167,7 @@ Public Class Inserir
         If Radio45.Checked = True Then Radiotampototal.Checked = False
         If Radio45.Checked = False Then Radiotampototal.Checked = True
         imagem = pastadomus + "radio45.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
@@ -171,6 +175,7 @@ Public Class Inserir
         If Radiotampototal.Checked = True Then Radio45.Checked = False
         If Radiotampototal.Checked = False Then Radio45.Checked = True
         imagem = pastadomus + "radiototal.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
@@ -179,31 +184,37 @@ Public Class Inserir
     ''' </summary>
     Private Sub TextLargura_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextLargura.GotFocus
         imagem = pastadomus + "largurarack.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
     Private Sub Textprofundidade_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Textprofundidade.GotFocus
         imagem = pastadomus + "profrack.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
     Private Sub Textaltura_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Textaltura.GotFocus
         imagem = pastadomus + "alturarack.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
     Private Sub Textlaterais_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Textlaterais.GotFocus
         imagem = pastadomus + "lateraisrack.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
     Private Sub Textbase_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Textbase.GotFocus
         imagem = pastadomus + "baserack.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         imagem = pastadomus + "rack.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
@@ -213,36 +224,43 @@ Public Class Inserir
 
     Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.GotFocus
         imagem = pastadomus + "recuobase.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.GotFocus
         imagem = pastadomus + "altbase.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
     Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox3.GotFocus
         imagem = pastadomus + "espchapa.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         imagem = pastadomus + "rack.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
         imagem = pastadomus + "rack2.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
     Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
         imagem = pastadomus + "rack3.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
     Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
         imagem = pastadomus + "rack.jpg"
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
