@@ -36,7 +36,7 @@ Public Class Inserir
     ''' <summary>
     ''' Focus on either button brings back the overall rack picture.
     ''' </summary>
-    Private Sub Button2_setfocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.GotFocus
+    Private Sub Button2_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.GotFocus
         imagem = pastadomus + "rack.jpg"
         If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
@@ -46,7 +46,7 @@ Public Class Inserir
         finaliza()
     End Sub
 
-    Private Sub Button1_setfocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.GotFocus
+    Private Sub Button1_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.GotFocus
         imagem = pastadomus + "rack.jpg"
         If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
@@ -180,33 +180,33 @@ Public Class Inserir
     End Sub
 
     ''' <summary>
-    ''' Despite the name, this runs on GotFocus, so the picture follows the field the user enters.
+    ''' The picture follows the field the user enters.
     ''' </summary>
-    Private Sub TextLargura_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextLargura.GotFocus
+    Private Sub TextLargura_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextLargura.GotFocus
         imagem = pastadomus + "largurarack.jpg"
         If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
-    Private Sub Textprofundidade_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Textprofundidade.GotFocus
+    Private Sub Textprofundidade_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Textprofundidade.GotFocus
         imagem = pastadomus + "profrack.jpg"
         If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
-    Private Sub Textaltura_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Textaltura.GotFocus
+    Private Sub Textaltura_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Textaltura.GotFocus
         imagem = pastadomus + "alturarack.jpg"
         If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
-    Private Sub Textlaterais_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Textlaterais.GotFocus
+    Private Sub Textlaterais_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Textlaterais.GotFocus
         imagem = pastadomus + "lateraisrack.jpg"
         If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
-    Private Sub Textbase_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Textbase.GotFocus
+    Private Sub Textbase_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Textbase.GotFocus
         imagem = pastadomus + "baserack.jpg"
         If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
@@ -222,19 +222,19 @@ Public Class Inserir
         System.Diagnostics.Process.Start("http://www.domuscad.com.br")
     End Sub
 
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.GotFocus
+    Private Sub TextBox2_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.GotFocus
         imagem = pastadomus + "recuobase.jpg"
         If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.GotFocus
+    Private Sub TextBox1_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.GotFocus
         imagem = pastadomus + "altbase.jpg"
         If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
     End Sub
 
-    Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox3.GotFocus
+    Private Sub TextBox3_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox3.GotFocus
         imagem = pastadomus + "espchapa.jpg"
         If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
