@@ -78,22 +78,22 @@ Public Class insercao
 
         'Puts the resbuf
         Return acedPutSym(varname, _
-          DirectCast(rb, DisposableWrapper).UnmanagedObject)
+          rb.UnmanagedObject)
 
     End Function
 
     Public Shared Sub EscreveVar(ByVal Variavel As String, ByVal Valor As String)
         'Escreve uma Variável (Tag = variável) que contém o diretório base 
-        Dim rbPrefixFactorPath As New ResultBuffer
+        Dim rbVariavel As New ResultBuffer
 
         Try
-            With rbPrefixFactorPath
+            With rbVariavel
                 ' The value is stored as text (RTSTR), so LerVar can read it back only if it
                 ' parses as a number.
                 .Add(New TypedValue(RTSTR, Valor))
             End With
 
-            AcadPutSym(Variavel, rbPrefixFactorPath)
+            AcadPutSym(Variavel, rbVariavel)
         Catch ex As Autodesk.AutoCAD.Runtime.Exception
             ' Only AutoCAD runtime exceptions are caught here; any other exception reaches the
             ' caller.
@@ -107,18 +107,18 @@ Public Class insercao
     ''' </summary>
     Public Shared Function LerVar(ByVal Variavel As String)
         'Lê uma Variável (Tag = variável) que contém o diretório base 
-        Dim rbPrefixFactorPath As ResultBuffer
+        Dim rbVariavel As ResultBuffer
         Dim stat As Integer = 0
 
         ' stat receives the acedGetSym status; the buffer comes back Nothing unless that status is
         ' 5100 and a pointer was returned.
-        rbPrefixFactorPath = AcadGetSym(Variavel, stat)
+        rbVariavel = AcadGetSym(Variavel, stat)
 
-        If rbPrefixFactorPath Is Nothing Then
+        If rbVariavel Is Nothing Then
             MsgBox("Retornei nada   resbuf")
             Return Nothing
         Else
-            Dim tpVals() As TypedValue = rbPrefixFactorPath.AsArray
+            Dim tpVals() As TypedValue = rbVariavel.AsArray
 
             If tpVals.Length = 0 Then
                 MsgBox("Retornei nada   tpVals")
@@ -128,8 +128,8 @@ Public Class insercao
             Try
                 ' Only the first value is read, and Double.Parse uses the current culture: under a
                 ' comma-decimal culture "2.5" parses as 25 and "2,5" as 2.5.
-                Dim prefixFactorPath As Double = Double.Parse(tpVals(0).Value.ToString)
-                Return prefixFactorPath
+                Dim valor As Double = Double.Parse(tpVals(0).Value.ToString)
+                Return valor
             Catch ex As System.Exception
                 MsgBox("Erro = " & ex.ToString)
                 Return Nothing
