@@ -43,20 +43,20 @@ namespace MUDACOR
             Interaction.MsgBox("ab");
             AcColorSettings cores = default;
             // The read fills every field first, so the later write-back keeps all colours not set
-            // below; the returned flag is stored but never checked, and if the read leaves the
+            // below; the returned flag is not checked, and if the read leaves the
             // struct untouched, the write sends zeros for every other colour.
-            var tmp1 = acedGetCurrentColors(ref cores);
+            acedGetCurrentColors(ref cores);
             // Only the model-space background changes; layout, parallel, block-editor and other
             // backgrounds keep the values just read.
             cores.dwGfxModelBkColor = 0x0005;
             // The same value goes to all five crosshair contexts, so the crosshair colour is
             // uniform across model, layout, parallel, perspective and block-editor views.
-            cores.dwModelCrossHairColor = (UInt32)0xFF;
-            cores.dwLayoutCrossHairColor = (UInt32)0xFF;
+            cores.dwModelCrossHairColor = 0xFF;
+            cores.dwLayoutCrossHairColor = 0xFF;
 
-            cores.dwParallelCrossHairColor = (UInt32)0xFF;
-            cores.dwPerspectiveCrossHairColor = (UInt32)0xFF;
-            cores.dwBEditCrossHairColor = (UInt32)0xFF;
+            cores.dwParallelCrossHairColor = 0xFF;
+            cores.dwPerspectiveCrossHairColor = 0xFF;
+            cores.dwBEditCrossHairColor = 0xFF;
             // The return value is ignored, so a failed write goes unreported and the command still
             // ends normally.
             acedSetCurrentColors(ref cores);
