@@ -18,26 +18,23 @@ My.Application.Info.DirectoryPath & "\listaelementos.txt") Then
             File.Delete( _
         My.Application.Info.DirectoryPath & "\listaelementos.txt")
         End If
-        Dim arquivo2 As New System.IO.StreamWriter _
+        Dim listaElementos As New System.IO.StreamWriter _
             (My.Application.Info.DirectoryPath & "\listaelementos.txt")
 
-        Dim xpos As String = Nothing
         Dim width, height, depth As Double
         width = 0 : height = 0 : depth = 0
 
         Dim myText As String = Nothing
 
-        Dim doc As Document = Application.DocumentManager.MdiActiveDocument
-        Dim ed As Editor = Application.DocumentManager.MdiActiveDocument.Editor
         Dim db As Database = Application.DocumentManager.MdiActiveDocument.Database
         ' Only the file name is kept, so "C:\obras\sala.dwg" becomes "sala.dwg".
-        Dim arquivoaberto As String = Path.GetFileName(db.OriginalFileName).ToString
+        Dim arquivoaberto As String = Path.GetFileName(db.OriginalFileName)
         If File.Exists _
          (My.Application.Info.DirectoryPath & "\projetoatual.txt") Then
             File.Delete _
                (My.Application.Info.DirectoryPath & "\projetoatual.txt")
         End If
-        Dim arquivo3 As New System.IO.StreamWriter _
+        Dim projetoAtual As New System.IO.StreamWriter _
             (My.Application.Info.DirectoryPath & "\projetoatual.txt")
 
         Try
@@ -48,25 +45,21 @@ My.Application.Info.DirectoryPath & "\listaelementos.txt") Then
                 For Each acObjId As ObjectId In btr
                     Dim acEnt As Entity = tr.GetObject(acObjId, OpenMode.ForRead)
 
-                    Dim myText2 As String = ""
                     If TypeOf acEnt Is Autodesk.AutoCAD.DatabaseServices.Solid3d Then
                         Dim idstring As String = acEnt.Handle.ToString
-                        Dim myLayer As String = acEnt.Layer.ToString
+                        Dim myLayer As String = acEnt.Layer
                         Dim Obj As Autodesk.AutoCAD.DatabaseServices.Solid3d = DirectCast(acEnt, Autodesk.AutoCAD.DatabaseServices.Solid3d)
                         Dim rb As ResultBuffer = Obj.XData
-                        Dim conta As Integer = 0 : Dim nomeobj As String = ""
+                        Dim nomeobj As String = ""
                         Dim subfabricamobiliario As String = ""
                         Dim array(3) As String : Dim arrayl As String = Nothing
                         ' Set by a 1001 entry named DOMUS, so only 1000 strings after it are parsed.
                         ' It is cleared once a string names a listed part, so each DOMUS entry yields
                         ' at most one line.
                         Dim objetoDomus As Boolean = False
-                        Dim handle4 As Handle = Obj.Handle
-                        Dim resulthandle As String = handle4.ToString
 
                         If Not IsNothing(rb) Then
                             For Each tpv As TypedValue In rb
-                                myText2 = myText2 & "  Xdata on " & tpv.TypeCode.ToString & " :" & tpv.Value
                                 ' The type code prints as its number, so "1001" here is the registered
                                 ' application name entry.
                                 If (Trim(tpv.TypeCode.ToString) = "1001") And (Trim(tpv.Value) = "DOMUS") Then
@@ -78,8 +71,7 @@ My.Application.Info.DirectoryPath & "\listaelementos.txt") Then
                                     ' stays Nothing and writes as empty.
                                     array = Split(tpv.Value, ";")
                                     nomeobj = array(0)
-                                    Dim conta2 As Integer = array.Count
-                                    If conta2 > 1 Then
+                                    If array.Count > 1 Then
                                         arrayl = array(1)
                                         If Trim(arrayl) = "tpi" Then
                                             arrayl = "IRREG" & arrayl
@@ -123,13 +115,10 @@ My.Application.Info.DirectoryPath & "\listaelementos.txt") Then
                                         ' 600, height 18 and depth 720.
                                         Dim PM As Extents3d? = Obj.Bounds
                                         If (PM.HasValue) Then
-                                            PM = Obj.Bounds
-                                            Dim ex As Extents3d = CType(PM, Extents3d)
+                                            Dim ex As Extents3d = PM.Value
                                             Dim xmax As Double = ex.MaxPoint.X
                                             Dim ymax As Double = ex.MaxPoint.Y
                                             Dim zmax As Double = ex.MaxPoint.Z
-                                            PM = Obj.Bounds
-                                            ex = CType(PM, Extents3d)
                                             Dim xmin As Double = ex.MinPoint.X
                                             Dim ymin As Double = ex.MinPoint.Y
                                             Dim zmin As Double = ex.MinPoint.Z
@@ -140,25 +129,21 @@ My.Application.Info.DirectoryPath & "\listaelementos.txt") Then
                                             ' be written "600,00". The quotes keep such a comma inside
                                             ' its field.
                                             myText = "'" & arrayl & "','" & width.ToString("0.00") & "','" & depth.ToString("0.00") & "','" & height.ToString("0.00") & "','" & nomeobj & "','" & myLayer & "','" & idstring & "'"
-                                            arquivo2.WriteLine(myText)
+                                            listaElementos.WriteLine(myText)
                                         End If
                                         objetoDomus = False
                                     End If
                                 End If
                             Next
-                        Else
-                            myText2 = "NONE"
                         End If
                         ' Caso seja um bloco
                     ElseIf LCase(acEnt.ToString) = LCase("Autodesk.AutoCAD.DatabaseServices.BlockReference") Then
                         Dim idbloco As String = acEnt.Handle.ToString
-                        Dim myLayer As String = acEnt.Layer.ToString
+                        Dim myLayer As String = acEnt.Layer
                         Dim Obj As Autodesk.AutoCAD.DatabaseServices.BlockReference = DirectCast(acEnt, Autodesk.AutoCAD.DatabaseServices.BlockReference)
                         Dim oAcCol As AttributeCollection = Obj.AttributeCollection
-                        Dim oDB As DBDictionary = tr.GetObject(db.GroupDictionaryId, OpenMode.ForRead)
                         Dim codigo As String = Nothing
                         Dim nome As String = Nothing
-                        Dim aux As String = Nothing
                         ' A size this block lacks is 0, not the one the entity before it left.
                         width = 0 : height = 0 : depth = 0
                         For Each ocAcObjId As ObjectId In oAcCol
@@ -185,20 +170,20 @@ My.Application.Info.DirectoryPath & "\listaelementos.txt") Then
                         ' are not listed. The columns are those of the solids: code first, name fifth.
                         If Not codigo = "" Then
                             myText = "'" & codigo & "','" & width.ToString("0.00") & "','" & depth.ToString("0.00") & "','" & height.ToString("0.00") & "','" & nome & "','" & myLayer & "','" & idbloco & "'"
-                            arquivo2.WriteLine(myText)
+                            listaElementos.WriteLine(myText)
                         End If
                     End If
                 Next
-                arquivo3.WriteLine(arquivoaberto)
+                projetoAtual.WriteLine(arquivoaberto)
                 tr.Commit()
             End Using
         Finally
             ' Closing flushes what was written, also when the scan stops on an error; lines still
             ' buffered are not on disk before this.
-            arquivo3.Close()
-            arquivo3.Dispose()
-            arquivo2.Close()
-            arquivo2.Dispose()
+            projetoAtual.Close()
+            projetoAtual.Dispose()
+            listaElementos.Close()
+            listaElementos.Dispose()
         End Try
     End Sub
 End Class
