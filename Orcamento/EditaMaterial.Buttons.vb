@@ -12,43 +12,17 @@ Partial Public Class EditaMaterial
     ''' </summary>
     Private Sub btnAltera_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAltera.Click
         Dim Row As DataGridViewRow = Nothing
-        Dim ComandoFita As DbCommand
         Dim ComandoChapas As DbCommand
-        Dim TaRevestimento1 As New Orcamento._C__Orcamento_Orcamento_mdfDataSet1TableAdapters.RevestimentoTableAdapter
         Dim DsPecas As New Orcamento._C__Orcamento_Orcamento_mdfDataSet4
         Dim TaPecas As New Orcamento._C__Orcamento_Orcamento_mdfDataSet4TableAdapters.PecasTableAdapter
-        Dim DsChapas As New Orcamento._C__Orcamento_Orcamento_mdfDataSet
-        Dim TaChapas As New Orcamento._C__Orcamento_Orcamento_mdfDataSetTableAdapters.ChapasTableAdapter
-        Dim TaRevestimento2 As New Orcamento._C__Orcamento_Orcamento_mdfDataSet1TableAdapters.RevestimentoTableAdapter
-        Dim TaRevestimento3 As New Orcamento._C__Orcamento_Orcamento_mdfDataSet1TableAdapters.RevestimentoTableAdapter
-        Dim TaRevestimento4 As New Orcamento._C__Orcamento_Orcamento_mdfDataSet1TableAdapters.RevestimentoTableAdapter
-        Dim DtFitas1 As New Orcamento._C__Orcamento_Orcamento_mdfDataSet2.FitasDataTable
-        Dim TaFitas1 As New Orcamento._C__Orcamento_Orcamento_mdfDataSet2TableAdapters.FitasTableAdapter
-        Dim DtFitas2 As New Orcamento._C__Orcamento_Orcamento_mdfDataSet2.FitasDataTable
-        Dim TaFitas2 As New Orcamento._C__Orcamento_Orcamento_mdfDataSet2TableAdapters.FitasTableAdapter
-        Dim DtFitas3 As New Orcamento._C__Orcamento_Orcamento_mdfDataSet2.FitasDataTable
-        Dim TaFitas3 As New Orcamento._C__Orcamento_Orcamento_mdfDataSet2TableAdapters.FitasTableAdapter
-        Dim DtFitas4 As New Orcamento._C__Orcamento_Orcamento_mdfDataSet2.FitasDataTable
-        Dim TaFitas4 As New Orcamento._C__Orcamento_Orcamento_mdfDataSet2TableAdapters.FitasTableAdapter
-        Dim DtFitas5 As New Orcamento._C__Orcamento_Orcamento_mdfDataSet2.FitasDataTable
-        Dim TaFitas5 As New Orcamento._C__Orcamento_Orcamento_mdfDataSet2TableAdapters.FitasTableAdapter
-        Dim DsOutros As New Orcamento._C__Orcamento_Orcamento_mdfDataSet5
-        Dim TaOutros As New Orcamento._C__Orcamento_Orcamento_mdfDataSet5TableAdapters.OutrosTableAdapter
         Dim RevestimentoInt As String = Nothing
         Dim CodPeca As String = Nothing
-        Dim CodFit As String = Nothing
-        Dim CodFitaDera As String = Nothing
         Dim RevestimentoExt As String = Nothing
         Dim FitaEsq As String = Nothing
-        Dim CodFitaDer As String = Nothing
         Dim FitaAba As String = Nothing
         Dim FitaAci As String = Nothing
         Dim FitaDir As String = Nothing
         Dim Descri As String = Nothing
-        Dim UniFitaDera As Double = 0
-        Dim UniFitaDer As Double = 0
-        Dim UniFitaAci As Double = 0
-        Dim UniFitaAba As Double = 0
         Dim UniOutro As String = Nothing
         Dim QuantFita As Integer
         Dim Fita As Double = 0
@@ -63,8 +37,6 @@ Partial Public Class EditaMaterial
         conexão.Open()
         ' With constraints off, Fill does not throw when the loaded rows break the dataset's keys
         ' or relations.
-        DsPecas.EnforceConstraints = False
-        TaPecas.Fill(DsPecas.Pecas)
         DsPecas.EnforceConstraints = False
         TaPecas.Fill(DsPecas.Pecas)
         txtTabela.Text = NomeTabela
@@ -164,7 +136,6 @@ Partial Public Class EditaMaterial
         Dim dataReader As DbDataReader = Nothing
         Dim Conjunto As String = Nothing
         Dim Visivel As Integer
-        Dim Path As Integer = 1
         ComandoChapas = conexão.CreateCommand
         ' Both sides are trimmed so padding stored in the columns does not stop a match.
         Dim CommandText As String = "SELECT * from ListaGeralPecas WHERE ((lTRIM(RTRIM(peca)) = " &
@@ -181,7 +152,6 @@ Partial Public Class EditaMaterial
         Conjunto = dataReader(1)
         Visivel = dataReader(5)
         dataReader.Close()
-        Dim dataReader1 As DbDataReader = Nothing
         ' Drops the last two characters of the table name, and every statement below uses this
         ' shortened name. A 10-character name becomes 8, and a name shorter than two characters
         ' makes Mid throw.
@@ -209,7 +179,6 @@ Partial Public Class EditaMaterial
                 If linhas4 <= 0 Then
                     MsgBox("Nada foi deletado nenhum  outros de conjunto")
                 End If
-                ComandoFita = conexão.CreateCommand
                 Dim Command3 As String = "Insert Into dbo.OutrosEscolhidosTabelas  (NomeTabela,Codigo,TipoMovel,Descricao,Peca,NomePeca,Valor,Quantidade, ValorTotal ) " & _
                 " " & " VALUES (@NomeTabela, @Codigo, @TipoMovel, @Descricao, @Peca, @NomePeca, @Valor, @Quantidade, @ValorTotal)"
                 ' One row for each extra item selected in DataGridView8, none when none is selected.
