@@ -69,8 +69,6 @@ Partial Public Class EditaMaterial
             ' Calling Open on a connection that is already open throws. The error is only shown,
             ' so callers continue as if connected.
             conexão.Open()
-            If conexão.State = ConnectionState.Open Then
-            End If
 
         Catch ex As System.Exception
             MessageBox.Show(ex.Message)
