@@ -18,7 +18,6 @@ namespace Autodesk.AutoCAD.ApplicationServices
     {
         public Document(Database database) { Database = database; }
         public Database Database { get; }
-        public EditorInput.Editor Editor { get; } = new EditorInput.Editor();
     }
 }
 

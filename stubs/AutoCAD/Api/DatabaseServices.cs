@@ -118,8 +118,6 @@ namespace Autodesk.AutoCAD.DatabaseServices
         public ObjectId ObjectId { get; internal set; }
     }
 
-    public class DBDictionary : DBObject { }
-
     public class Entity : DBObject
     {
         public Handle Handle { get; set; }
@@ -191,13 +189,11 @@ namespace Autodesk.AutoCAD.DatabaseServices
         {
             var space = new BlockTableRecord { owner = this };
             CurrentSpaceId = Add(space);
-            GroupDictionaryId = Add(new DBDictionary());
             TransactionManager = new TransactionManager();
         }
 
         public string OriginalFileName { get; set; } = "";
         public ObjectId CurrentSpaceId { get; }
-        public ObjectId GroupDictionaryId { get; }
         public TransactionManager TransactionManager { get; }
 
         internal ObjectId Add(DBObject obj)
